@@ -1,0 +1,333 @@
+Imports System.ComponentModel.Design
+Imports System.Globalization
+Imports System.Web
+Imports Microsoft.VisualBasic.FileIO
+Imports Microsoft.Win32
+
+''' <summary>
+''' Turns one configuration line into a CFG_ParsedCommand. Bad content is never thrown; each problem
+''' is Or-ed into OptionFlag and no flag is ever cleared.
+''' </summary>
+Public Class CFG_LineParserClass
+
+    Const CFG_OPTION_PREFIX As String = "set g_"
+    Const CFG_INSTRUCTION_PREFIX As String = "set"
+
+    ''' <summary>
+    ''' input must not be Nothing, since it is trimmed first. Blank and full-line comment lines
+    ''' return early with only &amp;H40 or &amp;H20 set.
+    ''' </summary>
+    Public Function CFG_Parse_Line(input As String) As CFG_ParsedCommand
+        Dim return_CFG_ParsedCmd As New CFG_ParsedCommand
+        Dim comment As String = Nothing
+        Dim instruction As String = Nothing
+        return_CFG_ParsedCmd.OptionFlag = 0
+        Dim settype_chars As String()
+        Dim optionTypeChar As Char
+        Dim optionType As String
+        Dim valueToParse As String
+        Dim matchingText As String
+
+        Dim cleanCmdLine As String = input.Trim()
+
+        ' Blank line
+        If (String.IsNullOrWhiteSpace(cleanCmdLine)) Then
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H40 ' Is empty or whitespace
+            Return (return_CFG_ParsedCmd)
+        End If
+
+        ' Check for full-line comment
+        If (cleanCmdLine.StartsWith("//")) Then
+            comment = cleanCmdLine
+            return_CFG_ParsedCmd.Comment = comment
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H20 ' Is comment (option 6)
+            Return (return_CFG_ParsedCmd)
+        End If
+
+        ' We have an instruction
+        Dim settypeInstruction As String = CFG_INSTRUCTION_PREFIX.ToLower()
+        ' Case-sensitive and found anywhere in the line; only a match at position 0 is stored as
+        ' Instruction.
+        Dim settypeInstructionPosition As Integer = cleanCmdLine.IndexOf(settypeInstruction)
+        If (settypeInstructionPosition = -1) Then
+            ' The instruction is not set command
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H2 ' Instruction invalid or missing  (option 1)
+        Else
+
+            If (settypeInstructionPosition = 0) Then
+                ' set is at the start of the line
+                Dim setInstruction As String = cleanCmdLine.Substring(settypeInstructionPosition, (CFG_INSTRUCTION_PREFIX.Length - settypeInstructionPosition))
+                instruction = setInstruction
+                Return_CFG_ParsedCmd.Instruction = instruction
+            End If
+        End If
+
+        ' Do we have comment ?
+        Dim commentPos As Integer = cleanCmdLine.IndexOf("//")
+        ' Position 0 cannot occur here because full-line comments already returned. Any "//" after
+        ' that, even inside a quoted value, starts the comment.
+        If (commentPos > 0) Then
+            ' Line with comments    
+
+            comment = cleanCmdLine.Substring(commentPos, (cleanCmdLine.Length - commentPos))
+            ' The comment is cut off before the prefix and value checks, so its text never reaches
+            ' the option name or value.
+            cleanCmdLine = cleanCmdLine.Substring(0, commentPos).Trim()
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H80 ' Comment are to be found but is another line than the CFG_OPTION_PREFIX
+        End If
+
+        ' The comment is upper-cased before the search, so the marker constants match only if they
+        ' hold no lower-case letters.
+        If ((comment IsNot Nothing) AndAlso (comment.ToUpper().Contains(CFG_SETUP_OVERRIDE_STR))) Then
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H100 ' Is Setup override
+        End If
+
+        If ((comment IsNot Nothing) AndAlso (comment.ToUpper().Contains(CFG_LAUNCHER_OVERRIDE_STR))) Then
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H200 ' Is launcher override
+        End If
+
+        ' Unlike the search above, this prefix test ignores case.
+        If (Not cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
+            Return_CFG_ParsedCmd.Instruction = Nothing
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H2 ' Instruction invalid or missing  (option 1)
+        End If
+
+        optionType = Nothing
+
+        ' A line that is exactly "set g_" passes this test but has no index 6; the Catch then
+        ' marks it as an unknown type.
+        If (cleanCmdLine.Length >= 6) And (cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
+            Try
+                ' Six characters long, so index 6 of a matching line holds the type letter, e.g.
+                ' "set g_nFoo 5" gives 'n'.
+                optionTypeChar = cleanCmdLine(6)
+                Return_CFG_ParsedCmd.OptionType = optionTypeChar
+            Catch ex As Exception
+                optionTypeChar = "?"
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (e.g. exceed number of columns and have been truncated)
+            End Try
+        Else
+            optionTypeChar = "?"
+            If (return_CFG_ParsedCmd.OptionFlag And &H20) Then
+                ' Try to access to something not set in the settings file
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
+            Else
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+            End If
+        End If
+
+        matchingText = Nothing
+        valueToParse = Nothing
+        Dim globalCfG_OPTION_PREFIX As String
+
+        ' Separate option name and value in a Dim whenever possible.
+
+        ' First case : string variable
+        If (String.IsNullOrWhiteSpace(cleanCmdLine)) Then
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1) 
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+
+        ElseIf (cleanCmdLine.Length >= CFG_OPTION_PREFIX.Length) Then
+            ' Drops the prefix but keeps the type letter, e.g. "set g_nFoo 5" leaves "nFoo 5", so
+            ' the stored name becomes "g_nFoo".
+            globalCfG_OPTION_PREFIX = cleanCmdLine.Substring(CFG_OPTION_PREFIX.Length).Trim()
+            Dim count_chars = globalCfG_OPTION_PREFIX.Length
+            If (count_chars <= 0) Then
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1) 
+
+            Else
+                ' Case-sensitive; the Select on the type letter below also only knows lower-case
+                ' b, n, f and s.
+                If (optionTypeChar = "s") Then
+                    ' there are two operations: separate the option name and then separate the option value
+                    Dim settype_optionname As String()
+                    ' Only spaces separate tokens; a tab stays inside a token.
+                    settype_optionname = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+
+                    If (settype_optionname.Count > 0) Then
+                        matchingText = settype_optionname(0)
+                    End If
+
+                    ' A quoted string value holding a space also gives more than two tokens, so it
+                    ' is flagged here as well.
+                    If (settype_optionname.Count > 2) Then
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                    End If
+
+                    settype_chars = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+
+                    If (matchingText.Length > (globalCfG_OPTION_PREFIX.Length + 1)) Then
+                        valueToParse = globalCfG_OPTION_PREFIX.Substring((matchingText.Length + 1))
+                    Else
+                        ' For strings the value is everything after the first token, so 'sName "a
+                        ' b"' gives '"a b"' with its inner spaces kept.
+                        valueToParse = globalCfG_OPTION_PREFIX.Substring(matchingText.Length)
+                    End If
+                    valueToParse = valueToParse.Trim()
+                Else
+                    settype_chars = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                End If
+                ' Now count the number of elements and count them
+                Select Case settype_chars.Length
+                    ' A single token means a name with no value.
+                    Case 1
+                        ' "g_" is put back because the prefix was stripped, e.g. "nFoo" becomes
+                        ' "g_nFoo".
+                        matchingText = "g_" + settype_chars(0)
+                        If (return_CFG_ParsedCmd.OptionFlag And &H20) Then
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
+                        Else
+                            ' At least, we have a string
+                            matchingText = "g_" + globalCfG_OPTION_PREFIX ' Re-affect the option name
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                        End If
+                    Case 2
+                        matchingText = "g_" + settype_chars(0) ' Re-affect the option name
+                        If (optionTypeChar <> "s") Then
+                            valueToParse = settype_chars(1)
+                        End If
+
+                    Case 3
+                        matchingText = "g_" + settype_chars(0) ' Re-affect the option name
+                        ' Is the option type string 
+                        If (optionTypeChar <> "s") Then
+                            ' Might for be a string cfg command
+                            valueToParse = settype_chars(1)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                        Else
+                            ' The option type string means double quote.
+                            ' all occurence after the settype_optionname separated by blanks are part of the string
+                            settype_chars(1) = valueToParse
+                        End If
+                        ' For strings this keeps the whole remainder taken above rather than only
+                        ' the second token.
+                        valueToParse = settype_chars(1)
+
+                    ' Four or more tokens; a string value still keeps the full remainder taken
+                    ' above.
+                    Case Else
+                        matchingText = "g_" + settype_chars(0) ' Re-affect the option name
+                        If (optionTypeChar <> "s") Then
+                            ' Here, we force the settype_chars(1) to be a simple string, The actual code must avoid to encapsulate string with double quote with space in-between
+                            valueToParse = settype_chars(1)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                        End If
+
+                End Select
+            End If
+
+        Else
+            ' The line is shorter than the six-character prefix, e.g. "set x".
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+            Return_CFG_ParsedCmd.ValueStr = valueToParse
+        End If
+
+
+        Select Case (optionTypeChar)
+            Case "b"c
+                ' Boolean type
+                optionType = "Boolean"
+                ' Only the 0 to 1 range is checked here; the Double parse below checks the text
+                ' format.
+                If (IsNumeric(valueToParse)) Then
+                    ' If boolean then numeric must be 0 or 1
+                    If (((valueToParse < 0) Or (valueToParse > 1))) Then
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                    End If
+                Else
+                    ' if boolean, then parameter must be numeric
+                    return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                    return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                End If
+            Case "n"c
+                ' Integer type
+                optionType = "Integer"
+            Case "f"c
+                ' Float Type
+                optionType = "Float"
+            Case "s"c
+                ' String Type
+                optionType = "String"
+            Case Else
+                optionType = "Unknown"
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
+        End Select
+
+        ' Numeric parsing to verify the value
+        If ((optionTypeChar <> "s"c) And (optionTypeChar <> "?"c)) Then
+            ' Only "b", "n" and "f" types
+
+            ' Verify the value type
+            Dim tempDouble As Double
+            ' Invariant culture, so "1.5" parses and "1,5" does not. Integer and Float values are
+            ' both only checked as Double here.
+            If (Double.TryParse(valueToParse, NumberStyles.Float, CultureInfo.InvariantCulture, tempDouble)) Then
+
+                Return_CFG_ParsedCmd.OptionName = matchingText
+                Return_CFG_ParsedCmd.ValueStr = valueToParse
+                Return_CFG_ParsedCmd.Comment = comment
+                Return_CFG_ParsedCmd.OptionType = optionType
+            Else
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+            End If
+
+        ElseIf (optionTypeChar = "s"c) Then
+            ' it's a string type
+            Dim strCount As Integer = PGMCFG_CountStringOccurrences(valueToParse, DOUBLE_QUOTE) 'Double quote
+
+            ' Exactly one pair of double quotes is required, e.g. '"abc"' counts 2 and '"a"b"'
+            ' counts 3; a missing value counts 0.
+            If (strCount <> 2) Then
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+            End If
+        End If
+
+        ' These run on every path past the early returns, so the fields are filled even when flags
+        ' report errors.
+        Return_CFG_ParsedCmd.OptionName = matchingText
+        Return_CFG_ParsedCmd.ValueStr = valueToParse
+        Return_CFG_ParsedCmd.Comment = comment
+        Return_CFG_ParsedCmd.OptionType = optionType
+
+        Return return_CFG_ParsedCmd
+
+    End Function
+
+    ''' <summary>
+    ''' Counts non-overlapping occurrences; pattern must be non-empty because the search advances by
+    ''' its length. A Nothing or empty value gives 0.
+    ''' </summary>
+    Private Function PGMCFG_CountStringOccurrences(value As String, pattern As String) As Integer
+        Dim posFuzzy As Integer = 0
+        Dim counting As Integer = 0
+
+        ' A Visual Basic string compare treats an empty string as equal to Nothing, so both skip
+        ' the loop.
+        If (value <> Nothing) Then
+
+            Do While ((posFuzzy <> -1))
+                posFuzzy = value.IndexOf(pattern, posFuzzy)
+                If ((posFuzzy <> -1)) Then
+                    posFuzzy = (posFuzzy + pattern.Length)
+                    counting += 1
+                End If
+            Loop
+        End If
+
+        Return counting
+    End Function
+
+End Class
