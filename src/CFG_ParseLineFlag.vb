@@ -15,3 +15,11 @@ Public Enum CFG_ParseLineFlag As UShort
     IsSetUpOverride = 256
     IsLauncherOverride = 512
 End Enum
+
+''' <summary>
+''' Flag_Option_Disabled is the mask of the five Invalid... bits of CFG_ParseLineFlag: a line with
+''' any of them is in error.
+''' </summary>
+Public Enum ParserFlag As UShort
+    Flag_Option_Disabled = &H1F
+End Enum

@@ -163,7 +163,7 @@ Public Class RegBMS
     ''' gives "AB". Returns Nothing for an empty array or a leading zero. The array must not be
     ''' Nothing, because LBound throws on it.
     ''' </summary>
-    Private Function REG_GetFalconBMS_PilotName(PilotNameDataByteArray() As Byte) As String
+    Friend Function REG_GetFalconBMS_PilotName(PilotNameDataByteArray() As Byte) As String
         Dim flag As Boolean = False
         Dim ret As String = Nothing
 
@@ -188,7 +188,7 @@ Public Class RegBMS
     ''' and stores the result in Sim.Reg_FalconBMS_PilotCallsignStr. Returns Nothing when Sim_List
     ''' is empty, the names differ or the bytes are Nothing.
     ''' </summary>
-    Private Function REG_GetFalconBMS_Callsign() As String
+    Friend Function REG_GetFalconBMS_Callsign() As String
         Dim ret As String = Nothing
 
         If Sim_List.Count > 0 Then
@@ -243,7 +243,7 @@ Public Class RegBMS
 
         Return vTwoDots
     End Function
-    Private Function CFG_GetFalcon_BMS_CurVersionThreeDots() As String
+    Friend Function CFG_GetFalcon_BMS_CurVersionThreeDots() As String
         Dim vOneDot As String
         Dim vThreeDots As String = Nothing
         vOneDot = CFG_GetFalconBMSVersion_OneDot()
