@@ -294,7 +294,7 @@ Partial Class Form1
         Me.CFG_dgv.AllowUserToAddRows = False
         Me.CFG_dgv.ReadOnly = True
         Me.CFG_dgv.SelectionMode = DataGridViewSelectionMode.FullRowSelect
-        Me.CFG_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
+        Me.CFG_dgv.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         Me.Controls.Add(Me.CFG_dgv)
 
         Me.PGMlbl_Dgv_LinesCount.Location = New Point(12, 538)
