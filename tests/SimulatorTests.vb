@@ -46,6 +46,23 @@ Public Class SimulatorTests
     End Sub
 
     <Fact>
+    Public Sub Start_SelectsThePreferredSimulator()
+        RegisterSimulator()
+        Registry.LocalMachine.CreateSubKey(REG_BMS_subkeyBenchmarkSims & "\Falcon BMS 4.36").Close()
+        ' The preferred one is the second as the registry lists them, so that "the first" can't pass.
+        Dim preferred As String = Registry.LocalMachine.OpenSubKey(REG_BMS_subkeyBenchmarkSims).GetSubKeyNames()(1)
+        Global.CFG_LineParser.My.MySettings.Default.PreferedSimultor = preferred
+        Try
+            Using window As Form1 = ShowForm1()
+                Assert.Equal(preferred, window.PGMREGlst_BMS_Sim_List.SelectedItem)
+                Assert.Equal(preferred, RegBMS.Sim.Sim_Selected)
+            End Using
+        Finally
+            Global.CFG_LineParser.My.MySettings.Default.PreferedSimultor = ""
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FileButton_FillsTheGrid_AndARowShowsItsParse()
         RegisterSimulator()
         Using window As Form1 = ShowForm1()
