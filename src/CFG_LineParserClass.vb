@@ -237,11 +237,10 @@ Public Class CFG_LineParserClass
             Case "b"c
                 ' Boolean type
                 optionType = "Boolean"
-                ' Only the 0 to 1 range is checked here; the Double parse below checks the text
-                ' format.
+                ' Only the values 0 and 1 pass here; the Double parse below checks the text format.
                 If (IsNumeric(valueToParse)) Then
                     ' If boolean then numeric must be 0 or 1
-                    If (((valueToParse < 0) Or (valueToParse > 1))) Then
+                    If (((valueToParse <> 0) And (valueToParse <> 1))) Then
                         return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
                         return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
                     End If

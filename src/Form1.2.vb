@@ -9,9 +9,10 @@ Partial Public Class Form1
         ' the grid is being filled are not parsed or recolored.
         If PGM_INIT_ProcessDone Then  't was PGM_DEBUG BUT should be FALSE at all times unless compiling Debug with a Process on INIT
             Try
-                ' Ensure a row is selected
+                ' Ensure a row is selected. RowEnter fires before the selection moves, so the
+                ' entered row is taken from e.RowIndex.
                 If CFG_dgv.SelectedRows.Count > 0 Then
-                    Dim selectedRow As DataGridViewRow = CFG_dgv.SelectedRows(0)
+                    Dim selectedRow As DataGridViewRow = CFG_dgv.Rows(e.RowIndex)
 
                     ' Initialize Line_Content
                     Dim Line_Content As String = Nothing
@@ -20,9 +21,8 @@ Partial Public Class Form1
                     For Each cell As DataGridViewCell In selectedRow.Cells
                         Dim columnName As String = CFG_dgv.Columns(cell.ColumnIndex).HeaderText
 
-                        ' An empty cell is written as the text "(null)" and still takes a slot in
-                        ' the rebuilt line.
-                        Dim cellValue As String = If(cell.Value Is Nothing, "(null)", cell.Value.ToString())
+                        ' An empty cell adds nothing to the rebuilt line.
+                        Dim cellValue As String = If(cell.Value Is Nothing, "", cell.Value.ToString())
                         ' Columns are skipped by header text, so renaming the "Line#" or "Flag"
                         ' header would put its value into the rebuilt line. Example: cells 12,
                         ' "A", "B", flag give "A B".
@@ -38,9 +38,9 @@ Partial Public Class Form1
                     ' Any set Flag_Option_Disabled bit turns the row red. Otherwise it is set back
                     ' to black, because the color stays on a row after it loses selection.
                     If (ParsedCommand.OptionFlag And ParserFlag.Flag_Option_Disabled) Then
-                        CFG_dgv.SelectedRows(0).DefaultCellStyle.ForeColor = Color.Red
+                        selectedRow.DefaultCellStyle.ForeColor = Color.Red
                     Else
-                        CFG_dgv.SelectedRows(0).DefaultCellStyle.ForeColor = Color.Black
+                        selectedRow.DefaultCellStyle.ForeColor = Color.Black
                     End If
 
                 End If
