@@ -15,7 +15,7 @@ Public Class CFG_LineParserClass
 
     ''' <summary>
     ''' input must not be Nothing, since it is trimmed first. Blank and full-line comment lines
-    ''' return early with only &amp;H40 or &amp;H20 set.
+    ''' return early with only IsEmptyLine or IsCommentOnly set.
     ''' </summary>
     Public Function CFG_Parse_Line(input As String) As CFG_ParsedCommand
         Dim return_CFG_ParsedCmd As New CFG_ParsedCommand
@@ -32,7 +32,7 @@ Public Class CFG_LineParserClass
 
         ' Blank line
         If (String.IsNullOrWhiteSpace(cleanCmdLine)) Then
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H40 ' Is empty or whitespace
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.IsEmptyLine
             Return (return_CFG_ParsedCmd)
         End If
 
@@ -40,7 +40,7 @@ Public Class CFG_LineParserClass
         If (cleanCmdLine.StartsWith("//")) Then
             comment = cleanCmdLine
             return_CFG_ParsedCmd.Comment = comment
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H20 ' Is comment (option 6)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.IsCommentOnly
             Return (return_CFG_ParsedCmd)
         End If
 
@@ -51,8 +51,8 @@ Public Class CFG_LineParserClass
         Dim settypeInstructionPosition As Integer = cleanCmdLine.IndexOf(settypeInstruction)
         If (settypeInstructionPosition = -1) Then
             ' The instruction is not set command
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H2 ' Instruction invalid or missing  (option 1)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidInstruction
         Else
 
             If (settypeInstructionPosition = 0) Then
@@ -74,24 +74,24 @@ Public Class CFG_LineParserClass
             ' The comment is cut off before the prefix and value checks, so its text never reaches
             ' the option name or value.
             cleanCmdLine = cleanCmdLine.Substring(0, commentPos).Trim()
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H80 ' Comment are to be found but is another line than the CFG_OPTION_PREFIX
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.HasInlineComment
         End If
 
         ' The comment is upper-cased before the search, so the marker constants match only if they
         ' hold no lower-case letters.
         If ((comment IsNot Nothing) AndAlso (comment.ToUpper().Contains(CFG_SETUP_OVERRIDE_STR))) Then
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H100 ' Is Setup override
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.IsSetUpOverride
         End If
 
         If ((comment IsNot Nothing) AndAlso (comment.ToUpper().Contains(CFG_LAUNCHER_OVERRIDE_STR))) Then
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H200 ' Is launcher override
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.IsLauncherOverride
         End If
 
         ' Unlike the search above, this prefix test ignores case.
         If (Not cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
             Return_CFG_ParsedCmd.Instruction = Nothing
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H2 ' Instruction invalid or missing  (option 1)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidInstruction
         End If
 
         optionType = Nothing
@@ -106,17 +106,17 @@ Public Class CFG_LineParserClass
                 Return_CFG_ParsedCmd.OptionType = optionTypeChar
             Catch ex As Exception
                 optionTypeChar = "?"
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (e.g. exceed number of columns and have been truncated)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
             End Try
         Else
             optionTypeChar = "?"
-            If (return_CFG_ParsedCmd.OptionFlag And &H20) Then
+            If (return_CFG_ParsedCmd.OptionFlag And CFG_ParseLineFlag.IsCommentOnly) Then
                 ' Try to access to something not set in the settings file
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
             Else
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
             End If
         End If
 
@@ -128,8 +128,8 @@ Public Class CFG_LineParserClass
 
         ' First case : string variable
         If (String.IsNullOrWhiteSpace(cleanCmdLine)) Then
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1) 
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
 
         ElseIf (cleanCmdLine.Length >= CFG_OPTION_PREFIX.Length) Then
             ' Drops the prefix but keeps the type letter, e.g. "set g_nFoo 5" leaves "nFoo 5", so
@@ -137,7 +137,7 @@ Public Class CFG_LineParserClass
             globalCfG_OPTION_PREFIX = cleanCmdLine.Substring(CFG_OPTION_PREFIX.Length).Trim()
             Dim count_chars = globalCfG_OPTION_PREFIX.Length
             If (count_chars <= 0) Then
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1) 
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
 
             Else
                 ' Case-sensitive; the Select on the type letter below also only knows lower-case
@@ -155,8 +155,8 @@ Public Class CFG_LineParserClass
                     ' A quoted string value holding a space also gives more than two tokens, so it
                     ' is flagged here as well.
                     If (settype_optionname.Count > 2) Then
-                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                     End If
 
                     settype_chars = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
@@ -179,13 +179,13 @@ Public Class CFG_LineParserClass
                         ' "g_" is put back because the prefix was stripped, e.g. "nFoo" becomes
                         ' "g_nFoo".
                         matchingText = "g_" + settype_chars(0)
-                        If (return_CFG_ParsedCmd.OptionFlag And &H20) Then
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
+                        If (return_CFG_ParsedCmd.OptionFlag And CFG_ParseLineFlag.IsCommentOnly) Then
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
                         Else
                             ' At least, we have a string
                             matchingText = "g_" + globalCfG_OPTION_PREFIX ' Re-affect the option name
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                         End If
                     Case 2
                         matchingText = "g_" + settype_chars(0) ' Re-affect the option name
@@ -199,8 +199,8 @@ Public Class CFG_LineParserClass
                         If (optionTypeChar <> "s") Then
                             ' Might for be a string cfg command
                             valueToParse = settype_chars(1)
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                         Else
                             ' The option type string means double quote.
                             ' all occurence after the settype_optionname separated by blanks are part of the string
@@ -217,8 +217,8 @@ Public Class CFG_LineParserClass
                         If (optionTypeChar <> "s") Then
                             ' Here, we force the settype_chars(1) to be a simple string, The actual code must avoid to encapsulate string with double quote with space in-between
                             valueToParse = settype_chars(1)
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                         End If
 
                 End Select
@@ -226,9 +226,9 @@ Public Class CFG_LineParserClass
 
         Else
             ' The line is shorter than the six-character prefix, e.g. "set x".
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H4 ' Option name is absent (option 1)
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
-            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
+            return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
             Return_CFG_ParsedCmd.ValueStr = valueToParse
         End If
 
@@ -241,13 +241,13 @@ Public Class CFG_LineParserClass
                 If (IsNumeric(valueToParse)) Then
                     ' If boolean then numeric must be 0 or 1
                     If (((valueToParse <> 0) And (valueToParse <> 1))) Then
-                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                        return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                     End If
                 Else
                     ' if boolean, then parameter must be numeric
-                    return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                    return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                    return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                    return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                 End If
             Case "n"c
                 ' Integer type
@@ -260,7 +260,7 @@ Public Class CFG_LineParserClass
                 optionType = "String"
             Case Else
                 optionType = "Unknown"
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H10 ' Unknown option type (option 5)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
         End Select
 
         ' Numeric parsing to verify the value
@@ -278,8 +278,8 @@ Public Class CFG_LineParserClass
                 Return_CFG_ParsedCmd.Comment = comment
                 Return_CFG_ParsedCmd.OptionType = optionType
             Else
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
             End If
 
         ElseIf (optionTypeChar = "s"c) Then
@@ -289,8 +289,8 @@ Public Class CFG_LineParserClass
             ' Exactly one pair of double quotes is required, e.g. '"abc"' counts 2 and '"a"b"'
             ' counts 3; a missing value counts 0.
             If (strCount <> 2) Then
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H8 ' Value is absent or invalid (option 3)
-                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or &H1 ' long line (option 2)
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
+                return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
             End If
         End If
 
