@@ -22,7 +22,7 @@ Public Class CFG_LineParserClass
         Dim comment As String = Nothing
         Dim instruction As String = Nothing
         return_CFG_ParsedCmd.OptionFlag = 0
-        Dim settype_chars As String()
+        Dim tokens As String()
         Dim optionTypeChar As Char
         Dim optionType As String
         Dim valueToParse As String
@@ -45,21 +45,19 @@ Public Class CFG_LineParserClass
         End If
 
         ' We have an instruction
-        Dim settypeInstruction As String = CFG_INSTRUCTION_PREFIX.ToLower()
         ' Case-sensitive and found anywhere in the line; only a match at position 0 is stored as
         ' Instruction.
-        Dim settypeInstructionPosition As Integer = cleanCmdLine.IndexOf(settypeInstruction)
-        If (settypeInstructionPosition = -1) Then
+        Dim instructionPosition As Integer = cleanCmdLine.IndexOf(CFG_INSTRUCTION_PREFIX)
+        If (instructionPosition = -1) Then
             ' The instruction is not set command
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidInstruction
         Else
 
-            If (settypeInstructionPosition = 0) Then
+            If (instructionPosition = 0) Then
                 ' set is at the start of the line
-                Dim setInstruction As String = cleanCmdLine.Substring(settypeInstructionPosition, (CFG_INSTRUCTION_PREFIX.Length - settypeInstructionPosition))
-                instruction = setInstruction
-                Return_CFG_ParsedCmd.Instruction = instruction
+                instruction = cleanCmdLine.Substring(instructionPosition, (CFG_INSTRUCTION_PREFIX.Length - instructionPosition))
+                return_CFG_ParsedCmd.Instruction = instruction
             End If
         End If
 
@@ -89,7 +87,7 @@ Public Class CFG_LineParserClass
 
         ' Unlike the search above, this prefix test ignores case.
         If (Not cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
-            Return_CFG_ParsedCmd.Instruction = Nothing
+            return_CFG_ParsedCmd.Instruction = Nothing
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidInstruction
         End If
@@ -98,12 +96,12 @@ Public Class CFG_LineParserClass
 
         ' A line that is exactly "set g_" passes this test but has no index 6; the Catch then
         ' marks it as an unknown type.
-        If (cleanCmdLine.Length >= 6) And (cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
+        If (cleanCmdLine.Length >= CFG_OPTION_PREFIX.Length) And (cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
             Try
                 ' Six characters long, so index 6 of a matching line holds the type letter, e.g.
                 ' "set g_nFoo 5" gives 'n'.
-                optionTypeChar = cleanCmdLine(6)
-                Return_CFG_ParsedCmd.OptionType = optionTypeChar
+                optionTypeChar = cleanCmdLine(CFG_OPTION_PREFIX.Length)
+                return_CFG_ParsedCmd.OptionType = optionTypeChar
             Catch ex As Exception
                 optionTypeChar = "?"
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
@@ -122,7 +120,7 @@ Public Class CFG_LineParserClass
 
         matchingText = Nothing
         valueToParse = Nothing
-        Dim globalCfG_OPTION_PREFIX As String
+        Dim optionText As String
 
         ' Separate option name and value in a Dim whenever possible.
 
@@ -134,9 +132,8 @@ Public Class CFG_LineParserClass
         ElseIf (cleanCmdLine.Length >= CFG_OPTION_PREFIX.Length) Then
             ' Drops the prefix but keeps the type letter, e.g. "set g_nFoo 5" leaves "nFoo 5", so
             ' the stored name becomes "g_nFoo".
-            globalCfG_OPTION_PREFIX = cleanCmdLine.Substring(CFG_OPTION_PREFIX.Length).Trim()
-            Dim count_chars = globalCfG_OPTION_PREFIX.Length
-            If (count_chars <= 0) Then
+            optionText = cleanCmdLine.Substring(CFG_OPTION_PREFIX.Length).Trim()
+            If (optionText.Length <= 0) Then
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
 
             Else
@@ -144,79 +141,79 @@ Public Class CFG_LineParserClass
                 ' b, n, f and s.
                 If (optionTypeChar = "s") Then
                     ' there are two operations: separate the option name and then separate the option value
-                    Dim settype_optionname As String()
+                    Dim stringTokens As String()
                     ' Only spaces separate tokens; a tab stays inside a token.
-                    settype_optionname = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                    stringTokens = optionText.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
-                    If (settype_optionname.Count > 0) Then
-                        matchingText = settype_optionname(0)
+                    If (stringTokens.Count > 0) Then
+                        matchingText = stringTokens(0)
                     End If
 
                     ' A quoted string value holding a space also gives more than two tokens, so it
                     ' is flagged here as well.
-                    If (settype_optionname.Count > 2) Then
+                    If (stringTokens.Count > 2) Then
                         return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
                         return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                     End If
 
-                    settype_chars = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                    tokens = optionText.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
 
-                    If (matchingText.Length > (globalCfG_OPTION_PREFIX.Length + 1)) Then
-                        valueToParse = globalCfG_OPTION_PREFIX.Substring((matchingText.Length + 1))
+                    If (matchingText.Length > (optionText.Length + 1)) Then
+                        valueToParse = optionText.Substring((matchingText.Length + 1))
                     Else
                         ' For strings the value is everything after the first token, so 'sName "a
                         ' b"' gives '"a b"' with its inner spaces kept.
-                        valueToParse = globalCfG_OPTION_PREFIX.Substring(matchingText.Length)
+                        valueToParse = optionText.Substring(matchingText.Length)
                     End If
                     valueToParse = valueToParse.Trim()
                 Else
-                    settype_chars = globalCfG_OPTION_PREFIX.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
+                    tokens = optionText.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
                 End If
                 ' Now count the number of elements and count them
-                Select Case settype_chars.Length
+                Select Case tokens.Length
                     ' A single token means a name with no value.
                     Case 1
                         ' "g_" is put back because the prefix was stripped, e.g. "nFoo" becomes
                         ' "g_nFoo".
-                        matchingText = "g_" + settype_chars(0)
+                        matchingText = "g_" + tokens(0)
                         If (return_CFG_ParsedCmd.OptionFlag And CFG_ParseLineFlag.IsCommentOnly) Then
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
                         Else
                             ' At least, we have a string
-                            matchingText = "g_" + globalCfG_OPTION_PREFIX ' Re-affect the option name
+                            matchingText = "g_" + optionText ' Re-affect the option name
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                         End If
                     Case 2
-                        matchingText = "g_" + settype_chars(0) ' Re-affect the option name
+                        matchingText = "g_" + tokens(0) ' Re-affect the option name
                         If (optionTypeChar <> "s") Then
-                            valueToParse = settype_chars(1)
+                            valueToParse = tokens(1)
                         End If
 
                     Case 3
-                        matchingText = "g_" + settype_chars(0) ' Re-affect the option name
+                        matchingText = "g_" + tokens(0) ' Re-affect the option name
                         ' Is the option type string 
                         If (optionTypeChar <> "s") Then
                             ' Might for be a string cfg command
-                            valueToParse = settype_chars(1)
+                            valueToParse = tokens(1)
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                         Else
                             ' The option type string means double quote.
-                            ' all occurence after the settype_optionname separated by blanks are part of the string
-                            settype_chars(1) = valueToParse
+                            ' all occurence after the option name separated by blanks are part of the string
+                            tokens(1) = valueToParse
                         End If
                         ' For strings this keeps the whole remainder taken above rather than only
                         ' the second token.
-                        valueToParse = settype_chars(1)
+                        valueToParse = tokens(1)
 
                     ' Four or more tokens; a string value still keeps the full remainder taken
                     ' above.
                     Case Else
-                        matchingText = "g_" + settype_chars(0) ' Re-affect the option name
+                        matchingText = "g_" + tokens(0) ' Re-affect the option name
                         If (optionTypeChar <> "s") Then
-                            ' Here, we force the settype_chars(1) to be a simple string, The actual code must avoid to encapsulate string with double quote with space in-between
-                            valueToParse = settype_chars(1)
+                            ' Here, we force the tokens(1) to be a simple string, The actual code must avoid to encapsulate string with double quote with space in-between
+                            valueToParse = tokens(1)
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
                             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
                         End If
@@ -229,7 +226,7 @@ Public Class CFG_LineParserClass
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
-            Return_CFG_ParsedCmd.ValueStr = valueToParse
+            return_CFG_ParsedCmd.ValueStr = valueToParse
         End If
 
 
@@ -273,10 +270,10 @@ Public Class CFG_LineParserClass
             ' both only checked as Double here.
             If (Double.TryParse(valueToParse, NumberStyles.Float, CultureInfo.InvariantCulture, tempDouble)) Then
 
-                Return_CFG_ParsedCmd.OptionName = matchingText
-                Return_CFG_ParsedCmd.ValueStr = valueToParse
-                Return_CFG_ParsedCmd.Comment = comment
-                Return_CFG_ParsedCmd.OptionType = optionType
+                return_CFG_ParsedCmd.OptionName = matchingText
+                return_CFG_ParsedCmd.ValueStr = valueToParse
+                return_CFG_ParsedCmd.Comment = comment
+                return_CFG_ParsedCmd.OptionType = optionType
             Else
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
@@ -296,10 +293,10 @@ Public Class CFG_LineParserClass
 
         ' These run on every path past the early returns, so the fields are filled even when flags
         ' report errors.
-        Return_CFG_ParsedCmd.OptionName = matchingText
-        Return_CFG_ParsedCmd.ValueStr = valueToParse
-        Return_CFG_ParsedCmd.Comment = comment
-        Return_CFG_ParsedCmd.OptionType = optionType
+        return_CFG_ParsedCmd.OptionName = matchingText
+        return_CFG_ParsedCmd.ValueStr = valueToParse
+        return_CFG_ParsedCmd.Comment = comment
+        return_CFG_ParsedCmd.OptionType = optionType
 
         Return return_CFG_ParsedCmd
 
@@ -310,17 +307,17 @@ Public Class CFG_LineParserClass
     ''' its length. A Nothing or empty value gives 0.
     ''' </summary>
     Private Function PGMCFG_CountStringOccurrences(value As String, pattern As String) As Integer
-        Dim posFuzzy As Integer = 0
+        Dim position As Integer = 0
         Dim counting As Integer = 0
 
         ' A Visual Basic string compare treats an empty string as equal to Nothing, so both skip
         ' the loop.
         If (value <> Nothing) Then
 
-            Do While ((posFuzzy <> -1))
-                posFuzzy = value.IndexOf(pattern, posFuzzy)
-                If ((posFuzzy <> -1)) Then
-                    posFuzzy = (posFuzzy + pattern.Length)
+            Do While ((position <> -1))
+                position = value.IndexOf(pattern, position)
+                If ((position <> -1)) Then
+                    position = (position + pattern.Length)
                     counting += 1
                 End If
             Loop
