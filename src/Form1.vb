@@ -15,7 +15,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' This is the background colour as RGB 65, 126, 154.
     ''' </summary>
-    Dim Bkgn_Color As Object = Color.FromArgb(65, 126, 154)
+    Dim Bkgn_Color As Color = Color.FromArgb(65, 126, 154)
 
     'Requise par le Concepteur Windows Form
     Private components As System.ComponentModel.IContainer
@@ -30,12 +30,11 @@ Partial Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Application.EnableVisualStyles() 'Allow visual styles flicker minimising
-        Me.Text = "BMSConfig - CFG Option Parser | Version 1.04"
+        Me.Text = "BMSConfig - CFG Option Parser | Version " + PGM_Version
         ' The custom cursor is built from an embedded resource through a stream, because the
         ' Cursor constructor takes a stream rather than a byte array.
         Dim ms As New IO.MemoryStream(My.Resources.F_16_Cursor)
         Me.Cursor = New Cursor(ms)
-        Me.Cursor = Me.Cursor
         Cursor.Show()
         PGM_ToolTip.SetToolTip(CFGbtn_FolderOpen_BMS_CFG, "Open [Falcon BMS\User\Config\] folder in Windows File Explorer.")
         CFG_ResetDisplay(True)  'Set display messages

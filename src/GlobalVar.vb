@@ -34,12 +34,11 @@ Public Class GlobalVar
     Public Shared Cfg_BMS_Config_VR_Filename As String
     Public Shared Cfg_BMS_Config_SRV_Filename As String
     ''' <summary>
-    ''' The literal """" is one double-quote character, so Char.Parse returns it, stored boxed as
-    ''' Object.
+    ''' The literal """"c is one double-quote character.
     ''' </summary>
-    Public Shared DOUBLE_QUOTE As Object = Char.Parse("""")
-    Public Shared CFG_SETUP_OVERRIDE_STR As Object = "// SETUP OVERRIDE"
-    Public Shared CFG_LAUNCHER_OVERRIDE_STR As Object = "// LAUNCHER OVERRIDE"
+    Public Shared DOUBLE_QUOTE As Char = """"c
+    Public Shared CFG_SETUP_OVERRIDE_STR As String = "// SETUP OVERRIDE"
+    Public Shared CFG_LAUNCHER_OVERRIDE_STR As String = "// LAUNCHER OVERRIDE"
     Public Shared ReadOnly FalconExecName As String = "Falcon BMS.exe"
     ''' <summary>
     ''' Shared flags start False; one value serves the whole process.
