@@ -57,7 +57,7 @@ Public Class CFG_LineParserClass
             If (instructionPosition = 0) Then
                 ' set is at the start of the line
                 instruction = cleanCmdLine.Substring(instructionPosition, (CFG_INSTRUCTION_PREFIX.Length - instructionPosition))
-                return_CFG_ParsedCmd.Instruction = instruction
+                Return_CFG_ParsedCmd.Instruction = instruction
             End If
         End If
 
@@ -87,7 +87,7 @@ Public Class CFG_LineParserClass
 
         ' Unlike the search above, this prefix test ignores case.
         If (Not cleanCmdLine.StartsWith(CFG_OPTION_PREFIX, StringComparison.OrdinalIgnoreCase)) Then
-            return_CFG_ParsedCmd.Instruction = Nothing
+            Return_CFG_ParsedCmd.Instruction = Nothing
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidInstruction
         End If
@@ -101,7 +101,7 @@ Public Class CFG_LineParserClass
                 ' Six characters long, so index 6 of a matching line holds the type letter, e.g.
                 ' "set g_nFoo 5" gives 'n'.
                 optionTypeChar = cleanCmdLine(CFG_OPTION_PREFIX.Length)
-                return_CFG_ParsedCmd.OptionType = optionTypeChar
+                Return_CFG_ParsedCmd.OptionType = optionTypeChar
             Catch ex As Exception
                 optionTypeChar = "?"
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
@@ -226,7 +226,7 @@ Public Class CFG_LineParserClass
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionName
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionType
             return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
-            return_CFG_ParsedCmd.ValueStr = valueToParse
+            Return_CFG_ParsedCmd.ValueStr = valueToParse
         End If
 
 
@@ -270,10 +270,10 @@ Public Class CFG_LineParserClass
             ' both only checked as Double here.
             If (Double.TryParse(valueToParse, NumberStyles.Float, CultureInfo.InvariantCulture, tempDouble)) Then
 
-                return_CFG_ParsedCmd.OptionName = matchingText
-                return_CFG_ParsedCmd.ValueStr = valueToParse
-                return_CFG_ParsedCmd.Comment = comment
-                return_CFG_ParsedCmd.OptionType = optionType
+                Return_CFG_ParsedCmd.OptionName = matchingText
+                Return_CFG_ParsedCmd.ValueStr = valueToParse
+                Return_CFG_ParsedCmd.Comment = comment
+                Return_CFG_ParsedCmd.OptionType = optionType
             Else
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidOptionValue
                 return_CFG_ParsedCmd.OptionFlag = return_CFG_ParsedCmd.OptionFlag Or CFG_ParseLineFlag.InvalidLine
@@ -293,10 +293,10 @@ Public Class CFG_LineParserClass
 
         ' These run on every path past the early returns, so the fields are filled even when flags
         ' report errors.
-        return_CFG_ParsedCmd.OptionName = matchingText
-        return_CFG_ParsedCmd.ValueStr = valueToParse
-        return_CFG_ParsedCmd.Comment = comment
-        return_CFG_ParsedCmd.OptionType = optionType
+        Return_CFG_ParsedCmd.OptionName = matchingText
+        Return_CFG_ParsedCmd.ValueStr = valueToParse
+        Return_CFG_ParsedCmd.Comment = comment
+        Return_CFG_ParsedCmd.OptionType = optionType
 
         Return return_CFG_ParsedCmd
 
